@@ -33,7 +33,10 @@ Public Class frmMain
         End Try
         ' Runs before every send, so each send reopens the port at 2400 baud; a missing or
         ' non-numeric selection arrives here as port 0.
-        com_init(comport_int, 2400)        'connect comport
+        If Not com_init(comport_int, 2400) Then        'connect comport
+            MsgBox("Cannot open COM" & comport_int)
+            Exit Sub
+        End If
         ' The value frame is ESC "QA", the text, then CR; "1000" makes 8 characters.
         Display_value = Chr(27) & "QA" & txtNumber.Text & vbCr
         com_send(Display_value, Len(Display_value))        'send data

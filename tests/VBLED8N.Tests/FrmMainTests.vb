@@ -45,6 +45,27 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
+    Public Sub PortThatCannotOpenIsReportedToTheUser()
+        Using form = OnCom3(ShownForm())
+            Dim dialog As Form = Nothing
+            Directory.CreateDirectory("COM3")
+            Try
+                Using closer As New Timer() With {.Interval = 200}
+                    AddHandler closer.Tick, Sub()
+                                                dialog = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(open) open IsNot form)
+                                                If dialog IsNot Nothing Then dialog.Close()
+                                            End Sub
+                    closer.Start()
+                    Find(Of Button)(form, "Button1").PerformClick()
+                End Using
+            Finally
+                Directory.Delete("COM3")
+            End Try
+            Assert.NotNull(dialog)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CheckingALabelSendsItsDigitFromBothButtons()
         Using form = OnCom3(ShownForm())
             Find(Of RadioButton)(form, "price").Checked = True
